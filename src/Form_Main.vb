@@ -566,7 +566,7 @@ Partial Public Class Form_Main
             ' Count starts at 0, so every selected file is visited.
             For Count = Count To fileDialog.FileNames.Count - 1
                 Try
-                    Dim td As Microsoft.Win32.TaskScheduler.TaskDefinition = ts.NewTaskFromFile(fileDialog.FileNames.Item(Count))
+                    Dim td As Microsoft.Win32.TaskScheduler.TaskDefinition = ts.NewTaskFromFile(fileDialog.FileNames(Count))
 
                     ' One credentials dialog is shown per imported file.
                     Dim f As New Form_admin_pass
@@ -577,9 +577,9 @@ Partial Public Class Form_Main
                             ' The task is registered in the root folder under the file name, so
                             ' "C:\x\Nightly.xml" becomes "Nightly". A failure shows its message
                             ' and the loop moves to the next file.
-                            ts.RootFolder.RegisterTaskDefinition(IO.Path.GetFileNameWithoutExtension(fileDialog.FileNames.Item(Count)), td, Microsoft.Win32.TaskScheduler.TaskCreation.Create, f.ComboBox_SelectUser.SelectedItem.ToString, Nothing, Microsoft.Win32.TaskScheduler.TaskLogonType.S4U, Nothing)
+                            ts.RootFolder.RegisterTaskDefinition(IO.Path.GetFileNameWithoutExtension(fileDialog.FileNames(Count)), td, Microsoft.Win32.TaskScheduler.TaskCreation.Create, f.ComboBox_SelectUser.SelectedItem.ToString, Nothing, Microsoft.Win32.TaskScheduler.TaskLogonType.S4U, Nothing)
                         Else
-                            ts.RootFolder.RegisterTaskDefinition(IO.Path.GetFileNameWithoutExtension(fileDialog.FileNames.Item(Count)), td, Microsoft.Win32.TaskScheduler.TaskCreation.Create, f.ComboBox_SelectUser.SelectedItem.ToString, f.TextBox_pass.Text, Microsoft.Win32.TaskScheduler.TaskLogonType.S4U, Nothing)
+                            ts.RootFolder.RegisterTaskDefinition(IO.Path.GetFileNameWithoutExtension(fileDialog.FileNames(Count)), td, Microsoft.Win32.TaskScheduler.TaskCreation.Create, f.ComboBox_SelectUser.SelectedItem.ToString, f.TextBox_pass.Text, Microsoft.Win32.TaskScheduler.TaskLogonType.S4U, Nothing)
 
                         End If
 

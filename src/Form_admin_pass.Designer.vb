@@ -85,6 +85,7 @@ Partial Class Form_admin_pass
         'Button_ok
         '
         Me.Button_ok.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.Button_ok.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Button_ok.Image = My.Resources.Resources.OK16
         Me.Button_ok.Location = New System.Drawing.Point(296, 164)
         Me.Button_ok.Name = "Button_ok"
@@ -97,6 +98,7 @@ Partial Class Form_admin_pass
         'Button_Canc
         '
         Me.Button_Canc.Anchor = System.Windows.Forms.AnchorStyles.None
+        Me.Button_Canc.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Button_Canc.Image = My.Resources.Resources.Delete16
         Me.Button_Canc.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.Button_Canc.Location = New System.Drawing.Point(35, 164)

@@ -16,13 +16,16 @@ Public Class Form_admin_pass
 
         For Each i As String In [Enum].GetNames(GetType(WellKnownSidType))
 
-            ' The SID is built without a domain and loses its first six characters, so
-            ' "S-1-5-32-544" is looked up as "32-544".
-            If GroupPrincipal.FindByIdentity(New PrincipalContext(ContextType.Machine), IdentityType.Sid, New SecurityIdentifier(CType([Enum].Parse(GetType(WellKnownSidType), i), WellKnownSidType), Nothing).ToString.Substring(6)) IsNot Nothing Then
-                ' Only names that resolve to a local machine group are listed. They are expanded
-                ' into their members below.
-                ComboBox_SelectUser.Items.Add(GroupPrincipal.FindByIdentity(New PrincipalContext(ContextType.Machine), IdentityType.Sid, New SecurityIdentifier(CType([Enum].Parse(GetType(WellKnownSidType), i), WellKnownSidType), Nothing).ToString.Substring(6)).Name)
-            End If
+            ' The SID is built without a domain, so the types that need one (such as the Account*
+            ' types and LogonIdsSid) throw and are passed over.
+            Try
+                If GroupPrincipal.FindByIdentity(New PrincipalContext(ContextType.Machine), IdentityType.Sid, New SecurityIdentifier(CType([Enum].Parse(GetType(WellKnownSidType), i), WellKnownSidType), Nothing).ToString) IsNot Nothing Then
+                    ' Only names that resolve to a local machine group are listed. They are expanded
+                    ' into their members below.
+                    ComboBox_SelectUser.Items.Add(GroupPrincipal.FindByIdentity(New PrincipalContext(ContextType.Machine), IdentityType.Sid, New SecurityIdentifier(CType([Enum].Parse(GetType(WellKnownSidType), i), WellKnownSidType), Nothing).ToString).Name)
+                End If
+            Catch ex As ArgumentException
+            End Try
 
         Next
 
