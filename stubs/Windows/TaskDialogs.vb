@@ -11,10 +11,10 @@ Namespace Microsoft.Win32.TaskScheduler
 
         Private ReadOnly task As Task
         Private ReadOnly registerOnAccept As Boolean
-        Friend ReadOnly DescriptionBox As New TextBox With {.Multiline = True, .Height = 60}
-        Friend ReadOnly CommandBox As New TextBox
-        Friend ReadOnly EnabledBox As New CheckBox With {.Text = "Enabled"}
-        Friend ReadOnly OkButton As New Button With {.Text = "OK", .DialogResult = DialogResult.OK}
+        Private ReadOnly DescriptionBox As New TextBox With {.Multiline = True, .Height = 60}
+        Private ReadOnly CommandBox As New TextBox
+        Private ReadOnly EnabledBox As New CheckBox With {.Text = "Enabled"}
+        Private ReadOnly OkButton As New Button With {.Text = "OK", .DialogResult = DialogResult.OK}
 
         Public Sub New(task As Task, editable As Boolean, registerOnAccept As Boolean)
             Me.task = task
