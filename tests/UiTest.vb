@@ -61,7 +61,7 @@ Public MustInherit Class UiTest
     End Sub
 
     Private Shared Function MakeFiles() As String
-        Dim folder As String = Path.Combine(Path.GetTempPath(), "taskdoctor-files-" & Guid.NewGuid().ToString("N"))
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "taskdoctor-test-files")
         Dim info As New ProcessStartInfo("bash", String.Join(" ", {Path.Combine(Repo, "stubs", "make-files.sh"), folder, GetType(TaskDoctor.Form_Main).Assembly.Location}.Select(Function(a) """" & a & """"))) With {.UseShellExecute = False}
         Process.Start(info).WaitForExit()
         Return folder
