@@ -74,8 +74,9 @@ Public Module VirusTotalService
     ''' <summary>Runs every engine on the file, keeps the report and answers as file/scan does.</summary>
     Private Function Scan(file As Byte()) As Dictionary(Of String, Object)
         Dim digest As String = Hex(SHA256.Create().ComputeHash(file))
-        Dim scanId As String = digest & "-" & DateTimeOffset.UtcNow.ToUnixTimeSeconds()
-        Dim permalink As String = "https://www.virustotal.com/file/" & digest & "/analysis/" & DateTimeOffset.UtcNow.ToUnixTimeSeconds() & "/"
+        Dim scanned As Long = DateTimeOffset.UtcNow.ToUnixTimeSeconds()
+        Dim scanId As String = digest & "-" & scanned
+        Dim permalink As String = "https://www.virustotal.com/file/" & digest & "/analysis/" & scanned & "/"
         Dim text As String = Latin1.GetString(file)
         Dim scans As New Dictionary(Of String, Object)
         For Each engine As KeyValuePair(Of String, Func(Of String, String)) In Engines
