@@ -40,4 +40,11 @@ Public Class StartTests
         Assert.Equal(names().OrderByDescending(Function(n) n, StringComparer.CurrentCulture), names())
     End Sub
 
+    <Fact>
+    Public Sub FileExitClosesTheMainWindow()
+        Dim form As TaskDoctor.Form_Main = NewMain()
+        form.ToolStripMenuItem_Exit.PerformClick()
+        Assert.False(form.Visible)
+    End Sub
+
 End Class

@@ -48,3 +48,47 @@ Public Class VirusTotalTests
     End Sub
 
 End Class
+
+Public Class VirusTotalKeyTests
+    Inherits UiTest
+
+    ''' <summary>Types the text into the input box and clicks OK.</summary>
+    Private Shared Function Type(text As String) As Action(Of Form)
+        Return Sub(box)
+                   AllControls(box).OfType(Of TextBox)().First().Text = text
+                   Press(box, "OK")
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub CheckingVirusTotalWithoutAKeyAsksForOne()
+        Dim form As TaskDoctor.Form_Main = NewMain()
+        form.CheckBox_MS.Checked = True
+        Answer(Click("Yes"), Type("my-key"), Click("OK"))
+        form.CheckBox_VT.Checked = True
+        Assert.Equal("my-key", Settings.VTApiKey)
+        Assert.True(form.CheckBox_VT.Checked)
+
+        form.CheckBox_VT.Checked = False
+        Settings("VTApiKey") = ""
+        Answer(Click("Yes"), Type(""))
+        form.CheckBox_VT.Checked = True
+        Assert.False(form.CheckBox_VT.Checked)
+        Assert.Equal("", Settings.VTApiKey)
+        Assert.Equal(3, Messages.Count)
+    End Sub
+
+    <Fact>
+    Public Sub TheKeyCanBeChangedFromTheToolsMenu()
+        Settings("VTApiKey") = "old-key"
+        Dim form As TaskDoctor.Form_Main = NewMain()
+        Answer(Sub(box)
+                   Assert.Equal("old-key", AllControls(box).OfType(Of TextBox)().First().Text)
+                   Type("new-key")(box)
+               End Sub, Click("OK"))
+        form.ToolStripMenuItem_APIKey.PerformClick()
+        Assert.Equal("new-key", Settings.VTApiKey)
+        Assert.Contains("saved", Messages.Single())
+    End Sub
+
+End Class
