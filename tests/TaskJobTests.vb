@@ -65,10 +65,7 @@ Public Class TaskJobTests
         Dim form As TaskDoctor.Form_Main = NewMain()
         Scan(form)
         SelectRows(form, "Repair")
-        Answer(Sub(dialog)
-                   AllControls(dialog).OfType(Of TextBox)().First().Text = "Repairs everything"
-                   Press(dialog, "OK")
-               End Sub)
+        Answer(Type("Repairs everything"))
         form.ToolStripMenuItem_Edit.PerformClick()
         Scan(form)
         Assert.Equal("Repairs everything", Row(form, "Repair").SubItems(4).Text)

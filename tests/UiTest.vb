@@ -126,6 +126,14 @@ Public MustInherit Class UiTest
                End Sub
     End Function
 
+    ''' <summary>Types the text into the dialog's first text box and clicks OK.</summary>
+    Protected Shared Function Type(text As String) As Action(Of Form)
+        Return Sub(dialog)
+                   AllControls(dialog).OfType(Of TextBox)().First().Text = text
+                   Press(dialog, "OK")
+               End Sub
+    End Function
+
     Protected Shared Sub Press(dialog As Form, button As String)
         AllControls(dialog).OfType(Of Button)().First(Function(b) b.Text.Replace("&", "") = button).PerformClick()
     End Sub

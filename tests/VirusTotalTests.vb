@@ -52,14 +52,6 @@ End Class
 Public Class VirusTotalKeyTests
     Inherits UiTest
 
-    ''' <summary>Types the text into the input box and clicks OK.</summary>
-    Private Shared Function Type(text As String) As Action(Of Form)
-        Return Sub(box)
-                   AllControls(box).OfType(Of TextBox)().First().Text = text
-                   Press(box, "OK")
-               End Sub
-    End Function
-
     <Fact>
     Public Sub CheckingVirusTotalWithoutAKeyAsksForOne()
         Dim form As TaskDoctor.Form_Main = NewMain()
