@@ -359,7 +359,7 @@ Partial Class Form_Main
         'ToolStripMenuItem_Exit
         '
         Me.ToolStripMenuItem_Exit.Name = "ToolStripMenuItem_Exit"
-        Me.ToolStripMenuItem_Exit.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.E), System.Windows.Forms.Keys)
+        Me.ToolStripMenuItem_Exit.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.Q), System.Windows.Forms.Keys)
         Me.ToolStripMenuItem_Exit.Size = New System.Drawing.Size(152, 24)
         Me.ToolStripMenuItem_Exit.Text = "&Exit"
         '

@@ -146,6 +146,9 @@ Partial Public Class Form_Main
             ' Without this reset the next scan would add to the old total.
             totalTasks = 0
 
+            ' The icons of the last scan go with its items.
+            ImageList_ListView.Images.Clear()
+
             'check tasks
             EnumFolderTasks(ts.RootFolder)
             ' Applied after enumeration, once all folder groups exist.
@@ -199,10 +202,10 @@ Partial Public Class Form_Main
 
         If CheckBox_MS.Checked = True Then
 
-            ' A missing Author or Source throws here. The exception is swallowed, and the task
-            ' falls through to the path check.
+            ' A missing Author, or a missing Source when the Author names no Microsoft, throws here.
+            ' The exception is swallowed, and the task falls through to the path check.
             Try
-                If t.Definition.RegistrationInfo.Author.Contains("Microsoft") Or t.Definition.RegistrationInfo.Source.Contains("Microsoft") Then
+                If t.Definition.RegistrationInfo.Author.Contains("Microsoft") OrElse t.Definition.RegistrationInfo.Source.Contains("Microsoft") Then
                     Exit Sub
                 End If
             Catch ex As Exception
@@ -245,11 +248,11 @@ Partial Public Class Form_Main
             exe = exe.Replace("%ProgramFiles%", System.Environment.GetEnvironmentVariable("ProgramFiles"))
 
             'cut anything after executable
-            Dim position As Integer = exe.IndexOf(".exe")
+            Dim position As Integer = exe.IndexOf(".exe", StringComparison.OrdinalIgnoreCase)
             ' For "C:\Tools\app.exe /q" the index is 12, giving 16 and cutting to
-            ' "C:\Tools\app.exe".
+            ' "C:\Tools\app.exe". A path without ".exe", such as a batch file's, is kept whole.
             position = position + 4
-            exe = exe.Substring(0, position)
+            exe = If(position >= 4, exe.Substring(0, position), exe.Trim())
 
             'if environment directory is omitted, add system directory
             If exe.Chars(1) <> ":" Then exe = System.Environment.GetFolderPath(System.Environment.SpecialFolder.System) & "\" & exe
@@ -451,9 +454,8 @@ Partial Public Class Form_Main
 
         Try
 
-            Dim ext As String = Path.GetExtension(file)
+            Dim ext As String = Path.GetExtension(file).ToLowerInvariant()
 
-            ' The comparison is case sensitive, so "APP.EXE" returns 3.
             If ext = ".dll" Or ext = ".exe" Then
 
                 If SigCheck.CheckSigExists.alreadySigned(file) = True Then
@@ -492,9 +494,9 @@ Partial Public Class Form_Main
 
     Private Sub ToolStripMenuItem_Edit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem_Edit.Click
         Try
-            ' The task is looked up by its display name across all folders, not through the Task
-            ' in Tag. With nothing selected, the index throws and is silently caught below.
-            Dim task As Microsoft.Win32.TaskScheduler.Task = ts.FindTask(ListView_Main.SelectedItems(0).Text, True)
+            ' The task is fetched by the path of the Task in Tag. With nothing selected, the index
+            ' throws and is silently caught below.
+            Dim task As Microsoft.Win32.TaskScheduler.Task = ts.GetTask(ListView_Main.SelectedItems(0).Tag.Path)
             Dim f As New TaskEditDialog(task, True, True)
             f.ShowDialog()
 

@@ -59,8 +59,8 @@ Public Class Form_admin_pass
 
         Next
 
-        ' Index 0 must exist, so at least one group must have been found above.
-        ComboBox_SelectUser.SelectedIndex = 0
+        ' Index 0 exists only when a group was found above.
+        If ComboBox_SelectUser.Items.Count > 0 Then ComboBox_SelectUser.SelectedIndex = 0
         ComboBox_SelectUser.Sorted = True
 
     End Sub

@@ -28,12 +28,15 @@ Public Class CheckTests
         AddTask("Trusted", Path.Combine(Files.Value, "trusted.exe"))
         AddTask("Untrusted", Path.Combine(Files.Value, "untrusted.exe"))
         AddTask("Unsigned", Path.Combine(Files.Value, "unsigned.exe"))
+        File.Copy(Path.Combine(Files.Value, "trusted.exe"), Path.Combine(Temp, "TRUSTED.EXE"))
+        AddTask("Upper case", Path.Combine(Temp, "TRUSTED.EXE"))
         Dim form As TaskDoctor.Form_Main = NewMain()
         form.CheckBox_Signatures.Checked = True
         Using TrustSampleRoot()
             Scan(form)
         End Using
         Assert.Equal(Color.GreenYellow, Row(form, "Trusted").BackColor)
+        Assert.Equal(Color.GreenYellow, Row(form, "Upper case").BackColor)
         Assert.Equal(Color.RosyBrown, Row(form, "Untrusted").BackColor)
         Assert.Equal(form.ListView_Main.BackColor, Row(form, "Unsigned").BackColor)
     End Sub

@@ -37,6 +37,11 @@ Public Class TaskJobTests
         Assert.Equal("Ready", Row(form, "Cleanup").SubItems(1).Text)
         Scan(form)
         Assert.Equal("Ready", Row(form, "Cleanup").SubItems(1).Text)
+
+        ' Ctrl+E in the list is Enable's shortcut, not Exit's: the window stays open.
+        Dim key As Message = Message.Create(form.ListView_Main.Handle, &H100, New IntPtr(Keys.E), IntPtr.Zero)
+        GetType(Control).GetMethod("ProcessCmdKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(form.ListView_Main, {key, Keys.Control Or Keys.E})
+        Assert.True(form.Visible)
     End Sub
 
     <Fact>
@@ -134,6 +139,12 @@ Public Class TaskJobTests
         Using credentials As New TaskDoctor.Form_admin_pass
             credentials.Show()
             Assert.Equal({"Administrators", "alice", "alice", "bob", "root", "Users"}, credentials.ComboBox_SelectUser.Items.Cast(Of String)())
+        End Using
+        Environment.SetEnvironmentVariable("TASKDOCTOR_GROUPS", Path.Combine(Temp, "no-groups.txt"))
+        Using credentials As New TaskDoctor.Form_admin_pass
+            credentials.Show()
+            Assert.True(credentials.Visible)
+            Assert.Empty(credentials.ComboBox_SelectUser.Items)
         End Using
     End Sub
 

@@ -31,12 +31,15 @@ Public Class VirusTotalTests
     <Fact>
     Public Sub ScanShowsHowManyEnginesFlaggedEachFile()
         AddTask("Missing", Path.Combine(Files.Value, "missing.exe"))
+        File.Copy(Path.Combine(Files.Value, "eicar.exe"), Path.Combine(Temp, "eicar.cmd"))
+        AddTask("Script", Path.Combine(Temp, "eicar.cmd"))
         Dim form As TaskDoctor.Form_Main = ScanWithKey("test-key")
         Assert.Equal("Reported as infected by 3 antivirus engines", Row(form, "Eicar").SubItems(3).Text)
         Assert.Equal(Color.DarkRed, Row(form, "Eicar").SubItems(3).BackColor)
         Assert.Equal("No infection", Row(form, "Clean").SubItems(3).Text)
         Assert.True(Row(form, "Clean").Font.Underline)
         Assert.Equal("File not found", Row(form, "Missing").SubItems(3).Text)
+        Assert.Equal("Reported as infected by 3 antivirus engines", Row(form, "Script").SubItems(3).Text)
     End Sub
 
     <Fact>

@@ -53,20 +53,6 @@ Namespace Microsoft.Win32.TaskScheduler
             Return If(File.Exists(FileOf(taskPath)), New Task(Me, taskPath), Nothing)
         End Function
 
-        Public Function FindTask(name As String, searchAllFolders As Boolean) As Task
-            Return FindIn(RootFolder, name, searchAllFolders)
-        End Function
-
-        Private Function FindIn(folder As TaskFolder, name As String, searchAllFolders As Boolean) As Task
-            Dim found As Task = folder.Tasks.FirstOrDefault(Function(t) t.Name = name)
-            If searchAllFolders Then
-                For Each subFolder As TaskFolder In folder.SubFolders
-                    If found Is Nothing Then found = FindIn(subFolder, name, True)
-                Next
-            End If
-            Return found
-        End Function
-
         Public Function NewTaskFromFile(xmlFile As String) As TaskDefinition
             Return New TaskDefinition(XDocument.Load(xmlFile))
         End Function
