@@ -564,9 +564,7 @@ Partial Public Class Form_Main
         End With
 
         If fileDialog.ShowDialog() = DialogResult.OK Then
-            Dim Count As Integer = 0
-            ' Count starts at 0, so every selected file is visited.
-            For Count = Count To fileDialog.FileNames.Count - 1
+            For Count As Integer = 0 To fileDialog.FileNames.Count - 1
                 Try
                     Dim td As Microsoft.Win32.TaskScheduler.TaskDefinition = ts.NewTaskFromFile(fileDialog.FileNames(Count))
 
